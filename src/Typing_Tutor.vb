@@ -47,7 +47,7 @@ Public Class Typing_Tutor
         Dim strcount As Integer
         str1 = txt_para.Text
         strcount = "0"
-        For Each str In str1
+        For Each str As Char In str1
 
             If str = Chr(0) Then
             Else
@@ -77,7 +77,7 @@ Public Class Typing_Tutor
         ' This count starts at 1 to match that extra log line. Typing 10 characters with 2
         ' mismatches gives 11 - 3 = 8 correct and 2 mistakes.
         strcount2 = "1"
-        For Each str In str2
+        For Each str As Char In str2
 
             If str = Chr(0) Then
             Else

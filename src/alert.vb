@@ -1,0 +1,25 @@
+Public Class alert
+
+    Private Sub alert_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Cleared on every load so that an earlier successful entry never carries over into this
+        ' prompt.
+        msggetquestionpass = ""
+        TextBox1.Text = ""
+    End Sub
+
+
+    Private Sub btn_submit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_submit.Click
+        If TextBox1.Text = "get@district" Then
+            msggetquestionpass = "get@district"
+            Me.Close()
+        Else
+            MsgBox("Not Valid Password! Please Contact Your District ICT Coordinator")
+        End If
+
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        msggetquestionpass = ""
+        Me.Close()
+    End Sub
+End Class
