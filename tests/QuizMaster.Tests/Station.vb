@@ -9,7 +9,7 @@ Imports System.Reflection
 Public MustInherit Class Station
     Implements IDisposable
 
-    Friend ReadOnly Main As Form1
+    Private Started As Form1
     Friend ReadOnly DataFolder As String = Path.Combine(Path.GetTempPath(), "quiz-" & Guid.NewGuid.ToString("N"))
     ''' <summary>The text of every message box answered, in order.</summary>
     Friend ReadOnly Messages As New List(Of String)
@@ -24,10 +24,21 @@ Public MustInherit Class Station
         Directory.CreateDirectory(DataFolder)
         AppDomain.CurrentDomain.SetData("DataDirectory", DataFolder)
         Watcher.Start()
-        Main = Global.QuizMaster.My.MyProject.Forms.Form1
-        Main.Show()
-        Pump()
+        connectdb()
     End Sub
+
+    ''' <summary>Form1, started at the first use, once the test has put in its rows.</summary>
+    Friend ReadOnly Property Main As Form1
+        Get
+            If Started Is Nothing Then
+                acsconn.Close()
+                Started = Forms.Form1
+                Started.Show()
+                Pump()
+            End If
+            Return Started
+        End Get
+    End Property
 
     Friend Shared ReadOnly Property Forms As Global.QuizMaster.My.MyProject.MyForms
         Get
@@ -90,6 +101,44 @@ Public MustInherit Class Station
         Sql("insert into student values (?,?,?,?,?,?,?,?)", id, name, "Father of " & name, cls, "GHS Village", "Block A", "400", district)
     End Sub
 
+    ''' <summary>Opens Student_Registration from Form1, chooses the district and submits the ID.</summary>
+    Friend Function Register(ByVal district As String, ByVal id As String) As Student_Registration
+        Assert.True(WaitFor(Function() Main.btn_next.Enabled))
+        Main.btn_next.PerformClick()
+        Dim registration As Student_Registration = Forms.Student_Registration
+        registration.cbdistt.SelectedIndex = registration.cbdistt.Items.IndexOf(district)
+        registration.txt_studentid.Text = id
+        registration.btn_submit.PerformClick()
+        Return registration
+    End Function
+
+    ''' <summary>Registers the student and starts the quiz.</summary>
+    Friend Function StartQuiz(ByVal id As String) As Quiz_Master
+        Register("Ludhiana", id).btn_startquiz.PerformClick()
+        Pump(100)
+        Return Forms.Quiz_Master
+    End Function
+
+    ''' <summary>Chooses the right option (the one Quiz_Master keeps in TextBox1) or a wrong one, and submits.</summary>
+    Friend Shared Sub Answer(ByVal quiz As Quiz_Master, ByVal right As Boolean)
+        Dim options As RadioButton() = {quiz.q1, quiz.q2, quiz.q3, quiz.q4}
+        Dim chosen As Integer = If(right, CInt(quiz.TextBox1.Text), CInt(quiz.TextBox1.Text) Mod 4 + 1)
+        options(chosen - 1).Checked = True
+        quiz.btn_next.PerformClick()
+    End Sub
+
+    ''' <summary>Answers alert_TT when the quiz ends.</summary>
+    Friend Shared Function TypingAlert(ByVal dialog As Form) As Boolean
+        If TypeOf dialog IsNot alert_TT Then Return False
+        DirectCast(dialog, alert_TT).btn_ok.PerformClick()
+        Return True
+    End Function
+
+    ''' <summary>Calls a form's own event handler, as its timer or mouse would.</summary>
+    Friend Shared Sub Raise(ByVal target As Object, ByVal handler As String, ByVal e As EventArgs)
+        target.GetType.GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {target, e})
+    End Sub
+
     Private Sub Watcher_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Watcher.Tick
         For Each dialog As Form In Application.OpenForms.Cast(Of Form).ToList
             If dialog.Modal AndAlso dialog.Visible AndAlso Answered.Add(dialog) Then
@@ -108,7 +157,7 @@ Public MustInherit Class Station
             Messages.Add(text.GetValue(dialog))
         End SyncLock
         Dim buttons As Button() = dialog.GetType.GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
-        Dim choice As Button = buttons.FirstOrDefault(Function(b) b IsNot Nothing AndAlso b.DialogResult = MessageAnswer)
+        Dim choice As Button = buttons.FirstOrDefault(Function(b) b IsNot Nothing AndAlso b.Text.Replace("&", "") = MessageAnswer.ToString)
         If choice IsNot Nothing Then choice.PerformClick() Else dialog.Close()
     End Sub
 
@@ -117,7 +166,7 @@ Public MustInherit Class Station
         For Each open As Form In Application.OpenForms.Cast(Of Form).ToList
             open.Close()
         Next
-        Main.Dispose()
+        If Started IsNot Nothing Then Started.Dispose()
         acsconn.Close()
         Try
             Directory.Delete(DataFolder, True)
