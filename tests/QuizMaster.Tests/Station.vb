@@ -129,8 +129,11 @@ Public MustInherit Class Station
 
     ''' <summary>Answers alert_TT when the quiz ends.</summary>
     Friend Shared Function TypingAlert(ByVal dialog As Form) As Boolean
-        If TypeOf dialog IsNot alert_TT Then Return False
-        DirectCast(dialog, alert_TT).btn_ok.PerformClick()
+        Return TypeOf dialog Is alert_TT AndAlso Click(DirectCast(dialog, alert_TT).btn_ok)
+    End Function
+
+    Friend Shared Function Click(ByVal button As Button) As Boolean
+        button.PerformClick()
         Return True
     End Function
 
