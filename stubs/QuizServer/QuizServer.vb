@@ -72,7 +72,9 @@ Public Module Program
     Public Function Start(ByVal address As String, ByVal folder As String) As ServiceHost
         QuestionService.DataFolder = Path.GetFullPath(folder)
         Dim host As New ServiceHost(GetType(QuestionService))
-        host.AddServiceEndpoint(GetType(ServiceReference2.student_quize_pro_2019_20Soap), New BasicHttpBinding(), address)
+        ' Exact keeps the listener on the address's own host (localhost), not on every interface.
+        Dim binding As New BasicHttpBinding With {.HostNameComparisonMode = HostNameComparisonMode.Exact}
+        host.AddServiceEndpoint(GetType(ServiceReference2.student_quize_pro_2019_20Soap), binding, address)
         host.Open()
         Return host
     End Function

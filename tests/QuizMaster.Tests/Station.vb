@@ -143,6 +143,8 @@ Public MustInherit Class Station
     End Sub
 
     Private Sub Watcher_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Watcher.Tick
+        ' A dialog shown again (ShowDialog keeps the form) is answered again.
+        Answered.RemoveWhere(Function(f) Not f.Visible)
         For Each dialog As Form In Application.OpenForms.Cast(Of Form).ToList
             If dialog.Modal AndAlso dialog.Visible AndAlso Answered.Add(dialog) Then
                 dialog.BeginInvoke(New Action(Sub() Answer(dialog)))
