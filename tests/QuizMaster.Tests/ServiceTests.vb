@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports System.ServiceModel
 
 ''' <summary>
@@ -41,7 +42,9 @@ Public Class ServiceTests
     Private Function Download() As fetchQues
         Dim fetch As fetchQues = Main.MdiChildren.OfType(Of fetchQues).Single
         fetch.btn_chkques.PerformClick()
-        Pump(3000)
+        Dim traceThread As FieldInfo = GetType(fetchQues).GetField("trace_thread", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Assert.True(WaitFor(Function() CInt(traceThread.GetValue(fetch)) = 1, 60))
+        Pump()
         Return fetch
     End Function
 
