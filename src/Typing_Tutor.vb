@@ -13,7 +13,7 @@ Public Class Typing_Tutor
         listpara()
         Label1.Text = ListBox1.Items(0)
 
-        mint.Text = Math.Round(districttype_t / 60)
+        mint.Text = districttype_t \ 60
         second.Text = districttype_t Mod 60
         Timer1.Enabled = True
 
@@ -120,7 +120,7 @@ Public Class Typing_Tutor
 
         charcount = strcount2
 
-        If strcount2 >= txt_para.TextLength Then
+        If strcount2 > txt_para.TextLength Then
             Timer1.Enabled = False
             insert()
             MsgBox("Typing Test is Over")

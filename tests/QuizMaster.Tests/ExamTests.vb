@@ -40,6 +40,13 @@ Public Class ExamTests
         registration.btn_submit.PerformClick()
         Assert.Equal("Please Write Correct Student E-Punjab ID", registration.lbl_msg.Text)
         Assert.False(registration.btn_startquiz.Visible)
+        ' A record that cannot be shown (no father's name) is not offered for the quiz.
+        Sql("insert into student (studentid,sname,class,sclname,blk,om,distt) values(?,?,?,?,?,?,?)", "1003", "Jot", "10th", "GHS Village", "Block A", "400", "Ludhiana")
+        registration.txt_studentid.Text = "1003"
+        registration.btn_submit.PerformClick()
+        Assert.Single(Messages)
+        Assert.Equal("Submit", registration.btn_submit.Text)
+        Assert.False(registration.btn_startquiz.Visible Or registration.Panel1.Visible)
     End Sub
 
     <Fact>
@@ -138,18 +145,30 @@ Public Class ExamTests
         typing.second.Text = "30"
         districttype_char = 80
         Try
-            ' The test ends one character before the paragraph's end.
             typing.txt_input.Text = typing.txt_para.Text.Substring(0, 40)
+            Assert.Empty(Rows("select * from result_d"))
+            typing.txt_input.Text = typing.txt_para.Text
         Finally
             districttype_char = 800
         End Try
         Pump()
         Assert.Equal({"Typing Test is Over"}, Messages)
-        ' 40 correct of districttype_char 80 is 50%, 5 of districttype_m 10; 600 - 450 seconds typed.
+        ' 41 correct of districttype_char 80 is 51%, 5 of districttype_m 10; 600 - 450 seconds typed.
         Assert.Equal({"1001", "Aman", "1", "100", "5", "150", "6", "250", "10th"}, Assert.Single(Rows("select * from result_d")).Select(Function(v) v.ToString))
         Assert.True(Main.MdiChildren.OfType(Of last).Any)
         Assert.True(Main.MenuStrip1.Enabled And Main.Panel1.Enabled)
         Assert.Equal("No. of Students Registered : 1", Main.lbl_total.Text)
+    End Sub
+
+    <Fact>
+    Public Sub TypingClockStartsFromTheAllowance()
+        districttype_t = 90
+        Try
+            Dim typing As Typing_Tutor = StartTypingTest("1001")
+            Assert.Equal("1", typing.mint.Text)
+        Finally
+            districttype_t = 600
+        End Try
     End Sub
 
     <Fact>
@@ -186,7 +205,7 @@ Public Class ExamTests
     <Fact>
     Public Sub TheNextStudentGetsAFreshRegistration()
         Dim typing As Typing_Tutor = StartTypingTest("1001")
-        typing.txt_input.Text = typing.txt_para.Text.Substring(0, 40)
+        typing.txt_input.Text = typing.txt_para.Text
         Pump()
         Dim registration As Student_Registration = Register("Ludhiana", "1002")
         Assert.Equal(0, marks)
