@@ -199,6 +199,8 @@ Public Class Student_Registration
                     End If
                 Catch ex As Exception
                     MsgBox(ex.Message)
+                    acsdr.Close()
+                    Exit Sub
                 End Try
                 acsdr.Close()
                 btn_submit.Text = "Reset"
