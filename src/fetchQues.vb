@@ -7,6 +7,7 @@ Public Class fetchQues
     ''' click always forces a fresh fetch.
     ''' </summary>
     Private Sub btn_chkques_Click(sender As Object, e As EventArgs) Handles btn_chkques.Click
+        If pic_chk = 1 Then Exit Sub
         strsql = "delete * from test"
         acscmd.CommandText = strsql
         acscmd.Connection = acsconn
@@ -42,6 +43,7 @@ Public Class fetchQues
         ' touches the controls itself.
         Timer1.Start()
         If t1.IsAlive = False And trace_thread = 0 Then
+            pic_chk = 1
             t1.Start()
         End If
         ' Right after the deletes test is empty, so chkpage drops to 0 until CopyToAccess sets it
@@ -72,7 +74,8 @@ Public Class fetchQues
         acsdr.Close()
     End Sub
     ''' <summary>
-    ''' pic_chk stays 1 only while getques runs, and trace_thread becomes 1 when it ends.
+    ''' pic_chk is 1 from the click that starts the download until getques ends, and trace_thread
+    ''' becomes 1 when it ends.
     ''' </summary>
     Sub MyBackgroundThread()
         trace_thread = 0
@@ -98,8 +101,10 @@ Public Class fetchQues
                 If System.Net.NetworkInformation.NetworkInterface.GetIsNetworkAvailable() Then
                 Else
                     MsgBox("Please Check Internet Connectivity First")
+                    acsconn.Close()
                     Exit Sub
                 End If
+                msggetquestionpass = ""
                 Dim qus As New ServiceReference2.student_quize_pro_2019_20SoapClient()
                 Dim set_value As New DataTable
                 Try
@@ -124,6 +129,7 @@ Public Class fetchQues
                     MsgBox("May Be Your Internet is Slow Down")
                 End Try
             End If
+            acsconn.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -171,6 +177,7 @@ Public Class fetchQues
                     counter = counter + 1
 
                 Next
+                myConnection.Close()
                 chkpage = 1
             Else
                 MsgBox("Questions Are Not Available Yet, Please Check Lator")
@@ -214,6 +221,7 @@ Public Class fetchQues
                     counter = counter + 1
 
                 Next
+                myConnection.Close()
                 ' This runs after CopyToAccess, so its chkpage value is the one Timer2 reads, and
                 ' an empty paragraph table resets it to 0.
                 chkpage = 1

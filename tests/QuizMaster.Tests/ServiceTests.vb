@@ -52,7 +52,10 @@ Public Class ServiceTests
     Public Sub DownloadStoresTheBanksAndEnablesRegistration()
         WriteBanks()
         Passwords("get@district")
+        ' A second click while the download runs starts no second download.
+        Main.MdiChildren.OfType(Of fetchQues).Single.btn_chkques.PerformClick()
         Dim fetch As fetchQues = Download()
+        Pump(1000)
         Assert.Equal(31, Rows("select * from test").Count)
         Assert.Equal({"1", "Question 1", "a", "b", "c", "d", "2", "10th"}, Rows("select q_id,question,a1,a2,a3,a4,ans,class from test where q_id=1").Single.Select(Function(v) v.ToString))
         Assert.Equal(9, Rows("select * from typetest").Count)
