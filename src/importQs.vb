@@ -32,7 +32,7 @@ Public Class importQs
             conStr = String.Empty
             Select Case extension
                 Case ".xlsx"
-                    conStr = String.Format(Excel03ConString, FileNameonly, HDR)
+                    conStr = String.Format(Excel07ConString, FileNameonly, HDR)
                 Case ".pdf"
                     conStr = String.Format(Excel07ConString, FileNameonly, HDR)
             End Select
@@ -49,6 +49,7 @@ Public Class importQs
 
             lbl_filename.Text = Path.GetFileName(OpenFileDialog1.FileName)
         Catch ex As Exception
+            lbl_filename.Text = ""
             MsgBox("Please Get Question File From DEO Office")
         End Try
     End Sub
@@ -57,6 +58,10 @@ Public Class importQs
         If lbl_filename.Text = "" Then
             MsgBox("First Import File by Click Upload Folder")
         Else
+            ' The old questions are replaced only when the whole file has been read and stored.
+            Dim imported As OleDbTransaction = acsconn.BeginTransaction()
+            acscmd.Transaction = imported
+            Dim failed As Boolean = False
             strsql = "delete * from test"
             acscmd.CommandText = strsql
             acscmd.Connection = acsconn
@@ -65,6 +70,7 @@ Public Class importQs
                 acscmd.Dispose()
             Catch ex As Exception
                 MsgBox(ex.Message)
+                failed = True
             End Try
             strsql = "delete * from typetest"
             acscmd.CommandText = strsql
@@ -74,6 +80,7 @@ Public Class importQs
                 acscmd.Dispose()
             Catch ex As Exception
                 MsgBox(ex.Message)
+                failed = True
             End Try
 
             Using connExcel As New OleDbConnection(conStr)
@@ -107,16 +114,19 @@ Public Class importQs
                                         acscmd.ExecuteNonQuery()
                                     Catch ex As Exception
                                         MsgBox(ex.Message + "ErrorQuestion")
+                                        failed = True
                                     End Try
                                     acscmd.Parameters.Clear()
                                     acscmd.Dispose()
                                 Catch ex As Exception
                                     MsgBox(ex.Message)
+                                    failed = True
                                 End Try
                                 i += 1
                             End While
                         Catch ex As Exception
                             MsgBox(ex.Message)
+                            failed = True
                         End Try
                         connExcel.Close()
                     End Using
@@ -150,11 +160,13 @@ Public Class importQs
                                         acscmd.ExecuteNonQuery()
                                     Catch ex As Exception
                                         MsgBox(ex.Message + " ErrorPara")
+                                        failed = True
                                     End Try
                                     acscmd.Parameters.Clear()
                                     acscmd.Dispose()
                                 Catch ex As Exception
                                     MsgBox(ex.Message)
+                                    failed = True
                                 End Try
                                 i += 1
 
@@ -162,11 +174,17 @@ Public Class importQs
 
                         Catch ex As Exception
                             MsgBox(ex.Message)
+                            failed = True
                         End Try
                         connExcel2.Close()
                     End Using
                 End Using
             End Using
+            If failed Then
+                imported.Rollback()
+                Exit Sub
+            End If
+            imported.Commit()
             MsgBox("Questions Has Been Updated Successfully")
             For x As Integer = Form1.MdiChildren.Length - 1 To 0 Step -1
                 Form1.MdiChildren(x).Close()

@@ -64,6 +64,11 @@ Namespace Global.System.Data.OleDb
             End If
         End Sub
 
+        ''' <summary>SQLite runs every command of the connection inside its transaction.</summary>
+        Public Function BeginTransaction() As OleDbTransaction
+            Return New OleDbTransaction(Sqlite.BeginTransaction())
+        End Function
+
         Public Sub Close()
             If Sqlite IsNot Nothing Then Sqlite.Close()
             Sqlite = Nothing
@@ -89,6 +94,22 @@ Namespace Global.System.Data.OleDb
         End Function
     End Class
 
+    Public Class OleDbTransaction
+        Private ReadOnly Inner As DbTransaction
+
+        Friend Sub New(ByVal inner As DbTransaction)
+            Me.Inner = inner
+        End Sub
+
+        Public Sub Commit()
+            Inner.Commit()
+        End Sub
+
+        Public Sub Rollback()
+            Inner.Rollback()
+        End Sub
+    End Class
+
     Public Class OleDbParameterCollection
         Inherits List(Of Object)
 
@@ -102,6 +123,7 @@ Namespace Global.System.Data.OleDb
 
         Public Property CommandText As String
         Public Property Connection As OleDbConnection
+        Public Property Transaction As OleDbTransaction
         Public ReadOnly Property Parameters As New OleDbParameterCollection
 
         Public Sub New()

@@ -77,5 +77,14 @@ Public Class ImportTests
         Pump()
         Assert.Equal({"Please Get Question File From DEO Office", "First Import File by Click Upload Folder"}, Messages)
         Assert.Equal(31, Rows("select * from test").Count)
+        ' A file that is gone by the time of Upload replaces nothing.
+        Dim workbook As String = Path.Combine(DataFolder, "questions.pdf")
+        WriteWorkbook(workbook, {New String() {"1", "Question 1", "a", "b", "c", "d", "3", "10th"}}, {New String() {"1", "Paragraph 1", "1"}})
+        import = Choose(workbook)
+        File.Delete(workbook)
+        Raise(import, "lbl_upload_Click", EventArgs.Empty)
+        Pump()
+        Assert.DoesNotContain("Questions Has Been Updated Successfully", Messages)
+        Assert.Equal(31, Rows("select * from test").Count)
     End Sub
 End Class
