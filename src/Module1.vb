@@ -45,7 +45,7 @@ Module Module1
     Public Sub resetdatabase()
 
         ' Removes every row of result_d. A failed delete is only shown, and the message and
-        ' restart below still run.
+        ' restart below do not run.
         strsql = "delete * from result_d"
         acscmd.CommandText = strsql
         acscmd.Connection = acsconn
@@ -54,6 +54,7 @@ Module Module1
             acscmd.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
+            Exit Sub
         End Try
 
         MsgBox("Your Database Has Been Cleaned & Quiz Master will Restart!")
@@ -76,9 +77,9 @@ Module Module1
             acscmd.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
+            Exit Sub
         End Try
 
-        ' This message appears even when the delete above failed.
         MsgBox("Your Database Has Been Cleaned." & vbCrLf & "No. of Students Registered is 0")
 
 
