@@ -33,9 +33,9 @@ lp:
         Dim rdoqn As Integer
         Dim quesrdm As New Random
 
-        ' Random.Next excludes its upper bound, so ids run from 1 to qc-1. An empty table leaves
-        ' qc at 0, and Next(1, 0) then throws.
-        rdoqn = quesrdm.Next(1, qc)
+        ' Random.Next excludes its upper bound, so ids run from 1 to qc. An empty table leaves
+        ' qc at 0, so only id 1 can be drawn, and the second draw finds no id left.
+        rdoqn = quesrdm.Next(1, qc + 1)
 
 
         ' ListBox1 keeps every id drawn so far, so no question repeats within one quiz.
