@@ -9,8 +9,8 @@ Public Class alert
 
 
     Private Sub btn_submit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_submit.Click
-        If TextBox1.Text = "get@district" Then
-            msggetquestionpass = "get@district"
+        If TextBox1.Text = System.Configuration.ConfigurationManager.AppSettings("QuestionPassword") Then
+            msggetquestionpass = TextBox1.Text
             Me.Close()
         Else
             MsgBox("Not Valid Password! Please Contact Your District ICT Coordinator")

@@ -9,9 +9,9 @@ Public Class uploadpass
 
 
     Private Sub btn_submit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_submit.Click
-        If TextBox1.Text = "up@district" Then
+        If TextBox1.Text = System.Configuration.ConfigurationManager.AppSettings("UploadPassword") Then
             ' Set only on an exact match; any other text leaves it empty.
-            msguploadpass = "up@district"
+            msguploadpass = TextBox1.Text
             Me.Close()
         Else
             MsgBox("Not Valid Password! Please Contact Your District ICT Coordinator")
