@@ -107,12 +107,12 @@ Module Module1
         End If
 
 
-        Dim folder10 As String
-        Dim folders10 As String() = System.IO.Directory.GetFileSystemEntries("D:\QUIZ_MASTER_RESULT_SHEETS_11\")
-        For Each folder10 In folders10
+        Dim folder11 As String
+        Dim folders11 As String() = System.IO.Directory.GetFileSystemEntries("D:\QUIZ_MASTER_RESULT_SHEETS_11\")
+        For Each folder11 In folders11
 
-            If System.IO.Directory.Exists(folder10) = False Then
-                System.IO.File.Delete(System.IO.Path.Combine("D:\QUIZ_MASTER_RESULT_SHEETS_11\", System.IO.Path.GetFileName(folder10)))
+            If System.IO.Directory.Exists(folder11) = False Then
+                System.IO.File.Delete(System.IO.Path.Combine("D:\QUIZ_MASTER_RESULT_SHEETS_11\", System.IO.Path.GetFileName(folder11)))
             End If
 
         Next

@@ -26,15 +26,15 @@ Public Class importQs
 
     Private Sub OpenFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
         Try
-            Dim FileNameonly As String = OpenFileDialog1.FileName
-            Dim extension As String = Path.GetExtension(FileNameonly)
+            Dim filePath As String = OpenFileDialog1.FileName
+            Dim extension As String = Path.GetExtension(filePath)
             Dim HDR As String = If(rbHeaderYes.Checked, "YES", "NO")
             conStr = String.Empty
             Select Case extension
                 Case ".xlsx"
-                    conStr = String.Format(Excel07ConString, FileNameonly, HDR)
+                    conStr = String.Format(Excel07ConString, filePath, HDR)
                 Case ".pdf"
-                    conStr = String.Format(Excel07ConString, FileNameonly, HDR)
+                    conStr = String.Format(Excel07ConString, filePath, HDR)
             End Select
             Using connExcel As New OleDbConnection(conStr)
                 Using cmdExcel As New OleDbCommand()
