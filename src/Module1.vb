@@ -7,15 +7,11 @@ Module Module1
     Public q As Integer = 1
     Public quiztime As Integer = 0
     Public typetime As Integer = 0
-    ''' <summary>
-    ''' These Integer defaults are written as strings and depend on implicit conversion, so "30"
-    ''' becomes 30 when the module is first used.
-    ''' </summary>
-    Public districtquiz_q As Integer = "30"
-    Public districtquiz_qt As Integer = "900"
-    Public districttype_char As Integer = "800"
-    Public districttype_t As Integer = "600"
-    Public districttype_m As Integer = "10"
+    Public districtquiz_q As Integer = 30
+    Public districtquiz_qt As Integer = 900
+    Public districttype_char As Integer = 800
+    Public districttype_t As Integer = 600
+    Public districttype_m As Integer = 10
     Public acsdr As OleDb.OleDbDataReader
     Public acsconn As New OleDb.OleDbConnection
     Public acsds As DataSet

@@ -20,7 +20,7 @@ Public Class Quiz_Master
         Form1.MenuStrip1.Enabled = False
         Form1.Panel1.Enabled = False
     End Sub
-    Dim qc As Integer = "0"
+    Dim qc As Integer = 0
 
    
 
@@ -128,22 +128,21 @@ lp:
 
 
         If q1.Checked = True Then
-            chkrdo = "1"
+            chkrdo = 1
 
         ElseIf q2.Checked = True Then
-            chkrdo = "2"
+            chkrdo = 2
 
         ElseIf q3.Checked = True Then
-            chkrdo = "3"
+            chkrdo = 3
 
 
         ElseIf q4.Checked = True Then
 
-            chkrdo = "4"
+            chkrdo = 4
         End If
 
-        ' Column 7 holds the number of the right option, compared with the chosen option "1" to
-        ' "4".
+        ' Column 7 holds the number of the right option, compared with the chosen option 1 to 4.
         If chkrdo = ans Then
             marks = marks + 1
             ' Both boxes start at "0" and collect question ids, e.g. "0-12-7".

@@ -8,11 +8,11 @@ Public Class Student_Registration
         lbl_msg.Text = ""
 
         ' Shared quiz values restart each time this form loads.
-        marks = "0"
-        typemarksper = "0"
-        quiztime = "0"
-        typetime = "0"
-        q = "1"
+        marks = 0
+        typemarksper = 0
+        quiztime = 0
+        typetime = 0
+        q = 1
 
 
     End Sub

@@ -46,7 +46,7 @@ Public Class Typing_Tutor
         Dim str1 As String
         Dim strcount As Integer
         str1 = txt_para.Text
-        strcount = "0"
+        strcount = 0
         For Each str As Char In str1
 
             If str = Chr(0) Then
@@ -76,7 +76,7 @@ Public Class Typing_Tutor
         str2 = txt_input.Text
         ' This count starts at 1 to match that extra log line. Typing 10 characters with 2
         ' mismatches gives 11 - 3 = 8 correct and 2 mistakes.
-        strcount2 = "1"
+        strcount2 = 1
         For Each str As Char In str2
 
             If str = Chr(0) Then
@@ -253,9 +253,9 @@ Public Class Typing_Tutor
 
         ' Correct characters as a percentage of districttype_char, which must not be zero. 45
         ' correct of 60 gives 75.
-        typemarksper = CInt(Math.Round(CDbl(mtype / districttype_char) * 100, 2))
+        typemarksper = CInt(Math.Round(mtype / districttype_char * 100, 2))
         ' With districttype_m 20 and marks 30, this is 15 + 30 = 45, so typemarks stores 15.
-        totresult = CInt(Math.Round(CDbl(districttype_m * (typemarksper / 100)), 2) + marks)
+        totresult = CInt(Math.Round(districttype_m * (typemarksper / 100), 2) + marks)
 
         strsql = "insert into result_d (sid,stdname,quizmarks,quiztime,typemarks,typetime,totalmarks,totalttaken,class) values (@a1, @a2, @a3, @a4, @a5, @a6, @a7, @a8, @a9)"
         acscmd.CommandText = strsql
