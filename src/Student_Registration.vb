@@ -23,7 +23,6 @@ Public Class Student_Registration
     ''' item 0 stays the "-Select-" placeholder.
     ''' </summary>
     Sub districtList()
-        Dim i As Integer = 0
         Try
             strsql = "select distinct (distt) from student"
             acscmd.CommandText = strsql
@@ -33,7 +32,6 @@ Public Class Student_Registration
             cbdistt.Items.Add("-Select-")
             While acsdr.Read
                 cbdistt.Items.Add(acsdr.Item(0))
-                i += 1
             End While
             acsdr.Close()
         Catch ex As Exception
@@ -128,7 +126,6 @@ Public Class Student_Registration
     End Sub
 
     Private Sub cbdistt_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbdistt.SelectedIndexChanged
-        Dim i As Integer = 0
         Try
             ' With no wildcard in the district name, LIKE matches the name as a whole.
             strsql = "select * from student where distt like @distt"

@@ -149,7 +149,6 @@ Public Class fetchQues
                 Dim myConnectionString As String = "provider=microsoft.jet.oledb.4.0; data source=|datadirectory|\quiz.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
                 Dim myConnection As New OleDbConnection(myConnectionString)
                 myConnection.Open()
-                Dim counter As Integer = 0
                 For Each r As DataRow In source.Rows
                     sqlstring = "insert into test" _
                         & "(q_Id,question,a1,a2,a3,a4,ans,class)" _
@@ -173,8 +172,6 @@ Public Class fetchQues
                     Catch ex As Exception
                         MsgBox(ex.Message)
                     End Try
-
-                    counter = counter + 1
 
                 Next
                 myConnection.Close()
@@ -202,7 +199,6 @@ Public Class fetchQues
                 Dim myConnectionString As String = "provider=microsoft.jet.oledb.4.0; data source=|datadirectory|\quiz.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
                 Dim myConnection As New OleDbConnection(myConnectionString)
                 myConnection.Open()
-                Dim counter As Integer = 0
                 For Each r As DataRow In source.Rows
                     sqlstring = "insert into typetest" _
                         & "(paraid,para,paralevel)" _
@@ -217,8 +213,6 @@ Public Class fetchQues
                     Catch ex As Exception
                         MsgBox(ex.Message)
                     End Try
-
-                    counter = counter + 1
 
                 Next
                 myConnection.Close()

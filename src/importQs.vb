@@ -87,8 +87,6 @@ Public Class importQs
                 Using cmdExcel As New OleDbCommand()
                     Using odaExcel As New OleDbDataAdapter()
 
-                        Dim dt As New DataTable()
-                        Dim i As Integer = 0
 
                         'Questions Good
                         Try
@@ -122,7 +120,6 @@ Public Class importQs
                                     MsgBox(ex.Message)
                                     failed = True
                                 End Try
-                                i += 1
                             End While
                         Catch ex As Exception
                             MsgBox(ex.Message)
@@ -137,8 +134,6 @@ Public Class importQs
                 Using cmdExcel2 As New OleDbCommand()
                     Using odaExcel2 As New OleDbDataAdapter()
 
-                        Dim dt2 As New DataTable()
-                        Dim i As Integer = 0
 
                         'Paragraphs Good
                         Try
@@ -168,7 +163,6 @@ Public Class importQs
                                     MsgBox(ex.Message)
                                     failed = True
                                 End Try
-                                i += 1
 
                             End While
 
